@@ -22,4 +22,8 @@ Partial Class FilterUserControl
 
     Public Event SelectedIndexChanged As EventHandler
 
+    Protected Sub DropDownList1_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
+        RaiseEvent SelectedIndexChanged(Me, e)
+    End Sub
+
 End Class

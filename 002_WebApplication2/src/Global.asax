@@ -1,0 +1,1 @@
+<%@ Application Language="VB" CodeBehind="Global.asax.vb" Inherits="WebApplication2.Global_asax" %>
